@@ -26,6 +26,27 @@ Public Class Form1Tests
         form.mtxtTimeCurrentMM.Text = mm
     End Sub
 
+    ' Sets the alarm for the current minute, with the form's timers shortened.
+    Private Function SetAlarmForNow() As Form1
+        If Now.Second >= 58 Then Threading.Thread.Sleep(3000)
+        Dim form = ShowForm()
+        form.Alarmtimer.Interval = 50
+        form.PlaysoundTimer.Interval = 50
+        form.btnTimeCurrent.PerformClick()
+        form.btnCalculate.PerformClick()
+        form.btnAlarm.PerformClick()
+        Assert.Equal("Alarm set for " & form.txtTimeCalculated.Text, form.btnAlarm.Text)
+        Return form
+    End Function
+
+    Private Sub PumpUntil(done As Func(Of Boolean), seconds As Double)
+        Dim limit = Now.AddSeconds(seconds)
+        While Not done() AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
     <Fact>
     Public Sub StartOpensForm1WithItsFieldsAndButtons()
         Dim shown As Form = Nothing
@@ -150,5 +171,37 @@ Public Class Form1Tests
         Assert.Equal("00:00", form.txtTimeCalculated.Text)
         Assert.Equal("(Wood)", form.lblType.Text)
         form.Close()
+    End Sub
+    <Fact>
+    Public Sub TheAlarmRingsAtTheSetMinuteAndPressingTheButtonStopsIt()
+        Dim form = SetAlarmForNow()
+        PumpUntil(Function() form.PlaysoundTimer.Enabled, 5)
+        Assert.Equal("It's time!", form.btnAlarm.Text)
+        ' ring.wav sits beside the program, so its plays do not fail.
+        PumpUntil(Function() False, 0.5)
+        Assert.Equal("It's time!", form.btnAlarm.Text)
+        form.btnAlarm.PerformClick()
+        Assert.Equal("Tell me when!", form.btnAlarm.Text)
+        Assert.False(form.Alarmtimer.Enabled)
+        Assert.False(form.PlaysoundTimer.Enabled)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AMissingSoundFileIsShownAndTheProgramGoesOn()
+        Dim folder = Environment.CurrentDirectory
+        ' On Linux the program looks for ring.wav in the current folder.
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        Try
+            Dim form = SetAlarmForNow()
+            PumpUntil(Function() form.btnAlarm.Text = "Ljudfil ej funnen!", 5)
+            Assert.Equal("Ljudfil ej funnen!", form.btnAlarm.Text)
+            PumpUntil(Function() False, 0.5)
+            Assert.True(form.Visible)
+            form.btnAlarm.PerformClick()
+            form.Close()
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
     End Sub
 End Class
