@@ -28,6 +28,7 @@ Public Class Form1Tests
 
     ' Sets the alarm for the current minute, with the form's timers shortened.
     Private Function SetAlarmForNow() As Form1
+        ' Keeps the calculated minute from passing before the alarm's first tick.
         If Now.Second >= 58 Then Threading.Thread.Sleep(3000)
         Dim form = ShowForm()
         form.Alarmtimer.Interval = 50
@@ -70,6 +71,7 @@ Public Class Form1Tests
         Assert.Equal(12 + 2 + 1, fields.Length)
         Assert.Equal({"Calculate", "Current Time :", "Tell me when!"}, buttons.OrderBy(Function(t) t))
     End Sub
+
     <Fact>
     Public Sub CurrentTimeWritesHourAndMinuteAsTwoDigits()
         Dim form = ShowForm()
@@ -172,12 +174,15 @@ Public Class Form1Tests
         Assert.Equal("(Wood)", form.lblType.Text)
         form.Close()
     End Sub
+
     <Fact>
     Public Sub TheAlarmRingsAtTheSetMinuteAndPressingTheButtonStopsIt()
         Dim form = SetAlarmForNow()
         PumpUntil(Function() form.PlaysoundTimer.Enabled, 5)
         Assert.Equal("It's time!", form.btnAlarm.Text)
-        ' ring.wav sits beside the program, so its plays do not fail.
+        ' ring.wav sits beside the program, so its plays do not fail; the alarm's own ticks no longer
+        ' write over what they show.
+        form.Alarmtimer.Interval = 60000
         PumpUntil(Function() False, 0.5)
         Assert.Equal("It's time!", form.btnAlarm.Text)
         form.btnAlarm.PerformClick()
