@@ -38,30 +38,30 @@ Public Class Form1
 
         Dim tidW, tidM, tidI, tidC, tidL As Double
 
-        If txtADWood.Text.Length > 0 And txtACWood.TextLength > 0 Then diff = CInt(txtADWood.Text) - CInt(txtACWood.Text) Else diff = 0
+        If IsNumeric(txtADWood.Text) And IsNumeric(txtACWood.Text) Then diff = CInt(txtADWood.Text) - CInt(txtACWood.Text) Else diff = 0
 
-        If txtAPHWood.TextLength > 0 Then
+        If IsNumeric(txtAPHWood.Text) AndAlso CInt(txtAPHWood.Text) <> 0 Then
             tidW = diff / CInt(txtAPHWood.Text)
         Else
             tidW = 0
         End If
 
-        If txtADMud.Text.Length > 0 And txtACMud.TextLength > 0 Then diff = CInt(txtADMud.Text) - CInt(txtACMud.Text) Else diff = 0
-        If txtAPHMud.TextLength > 0 Then
+        If IsNumeric(txtADMud.Text) And IsNumeric(txtACMud.Text) Then diff = CInt(txtADMud.Text) - CInt(txtACMud.Text) Else diff = 0
+        If IsNumeric(txtAPHMud.Text) AndAlso CInt(txtAPHMud.Text) <> 0 Then
             tidM = diff / CInt(txtAPHMud.Text)
         Else
             tidM = 0
         End If
 
-        If txtADIron.Text.Length > 0 And txtACIron.TextLength > 0 Then diff = CInt(txtADIron.Text) - CInt(txtACIron.Text) Else diff = 0
-        If txtAPHIron.TextLength > 0 Then
+        If IsNumeric(txtADIron.Text) And IsNumeric(txtACIron.Text) Then diff = CInt(txtADIron.Text) - CInt(txtACIron.Text) Else diff = 0
+        If IsNumeric(txtAPHIron.Text) AndAlso CInt(txtAPHIron.Text) <> 0 Then
             tidI = diff / CInt(txtAPHIron.Text)
         Else
             tidI = 0
         End If
 
-        If txtADWeat.Text.Length > 0 And txtACWeat.TextLength > 0 Then diff = CInt(txtADWeat.Text) - CInt(txtACWeat.Text) Else diff = 0
-        If txtAPHWeat.TextLength > 0 Then
+        If IsNumeric(txtADWeat.Text) And IsNumeric(txtACWeat.Text) Then diff = CInt(txtADWeat.Text) - CInt(txtACWeat.Text) Else diff = 0
+        If IsNumeric(txtAPHWeat.Text) AndAlso CInt(txtAPHWeat.Text) <> 0 Then
             tidC = diff / CInt(txtAPHWeat.Text)
         Else
             tidC = 0
@@ -84,9 +84,9 @@ Public Class Form1
         tidMM = tidL * 60 Mod 60
 
         'Adds your current timer
-        If Len(mtxtTimeCurrentHH.Text) < 1 Then mtxtTimeCurrentHH.Text = "00"
+        If Not IsNumeric(mtxtTimeCurrentHH.Text) Then mtxtTimeCurrentHH.Text = "00"
         tidHH += CInt(mtxtTimeCurrentHH.Text)
-        If Len(mtxtTimeCurrentMM.Text) < 1 Then mtxtTimeCurrentMM.Text = "00"
+        If Not IsNumeric(mtxtTimeCurrentMM.Text) Then mtxtTimeCurrentMM.Text = "00"
         tidMM += CInt(mtxtTimeCurrentMM.Text)
 
         'Rensar tid så inte timmen är mer än 24, och minuterna mer än 60...

@@ -176,6 +176,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AZeroPerHourOrTextThatIsNoNumberCountsAsAnEmptyField()
+        Dim form = ShowForm()
+        SetTime(form, "ab", "07")
+        ' Wood is not produced and Mud's current amount is no number; Iron takes an hour.
+        Fill(form.txtACWood, form.txtAPHWood, form.txtADWood, "100", "0", "200")
+        Fill(form.txtACMud, form.txtAPHMud, form.txtADMud, "x", "10", "500")
+        Fill(form.txtACIron, form.txtAPHIron, form.txtADIron, "0", "100", "100")
+        form.btnCalculate.PerformClick()
+        Assert.Equal("00", form.mtxtTimeCurrentHH.Text)
+        Assert.Equal("01:07", form.txtTimeCalculated.Text)
+        Assert.Equal("(Iron)", form.lblType.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheAlarmRingsAtTheSetMinuteAndPressingTheButtonStopsIt()
         Dim form = SetAlarmForNow()
         PumpUntil(Function() form.PlaysoundTimer.Enabled, 5)
