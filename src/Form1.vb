@@ -76,6 +76,7 @@ Public Class Form1
         If tidM > tidL Then tidL = tidM : lblType.Text = "(Mud)"
         If tidI > tidL Then tidL = tidI : lblType.Text = "(Iron)"
         If tidC > tidL Then tidL = tidC : lblType.Text = "(Weat)"
+        If tidL < 0 Then tidL = 0
 
         tidHH = Int(tidL)
         ' The product is taken Mod 60 as a Double and then rounded into an Integer. For example,

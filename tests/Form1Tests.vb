@@ -191,6 +191,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ResourcesAlreadyThereAreReadyNow()
+        Dim form = ShowForm()
+        SetTime(form, "10", "00")
+        For Each resource In {"Wood", "Mud", "Iron", "Weat"}
+            ' Half an hour past the desired amount.
+            Fill(form.Controls("txtAC" & resource), form.Controls("txtAPH" & resource), form.Controls("txtAD" & resource), "150", "100", "100")
+        Next
+        form.btnCalculate.PerformClick()
+        Assert.Equal("10:00", form.txtTimeCalculated.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheAlarmRingsAtTheSetMinuteAndPressingTheButtonStopsIt()
         Dim form = SetAlarmForNow()
         PumpUntil(Function() form.PlaysoundTimer.Enabled, 5)
