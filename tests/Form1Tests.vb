@@ -15,10 +15,10 @@ Public Class Form1Tests
     End Function
 
     ' Fills one resource's current, per hour and desired fields.
-    Private Sub Fill(current As TextBox, perHour As TextBox, desired As TextBox, c As String, p As String, d As String)
-        current.Text = c
-        perHour.Text = p
-        desired.Text = d
+    Private Sub Fill(form As Form1, resource As String, c As String, p As String, d As String)
+        form.Controls("txtAC" & resource).Text = c
+        form.Controls("txtAPH" & resource).Text = p
+        form.Controls("txtAD" & resource).Text = d
     End Sub
 
     Private Sub SetTime(form As Form1, hh As String, mm As String)
@@ -86,7 +86,7 @@ Public Class Form1Tests
     Public Sub CalculateAddsTheHoursToTheCurrentTime()
         Dim form = ShowForm()
         SetTime(form, "05", "07")
-        Fill(form.txtACWood, form.txtAPHWood, form.txtADWood, "100", "50", "200")
+        Fill(form, "Wood", "100", "50", "200")
         form.btnCalculate.PerformClick()
         Assert.Equal("07:07", form.txtTimeCalculated.Text)
         Assert.Equal("(Wood)", form.lblType.Text)
@@ -119,7 +119,7 @@ Public Class Form1Tests
         For Each resource In {"Wood", "Mud", "Iron", "Weat"}
             ' One hour each, three for the longest.
             Dim desired = If(resource = longest, "300", "100")
-            Fill(form.Controls("txtAC" & resource), form.Controls("txtAPH" & resource), form.Controls("txtAD" & resource), "0", "100", desired)
+            Fill(form, resource, "0", "100", desired)
         Next
         form.btnCalculate.PerformClick()
         Assert.Equal("13:00", form.txtTimeCalculated.Text)
@@ -131,8 +131,8 @@ Public Class Form1Tests
     Public Sub ATieKeepsTheFirstResource()
         Dim form = ShowForm()
         SetTime(form, "10", "00")
-        Fill(form.txtACMud, form.txtAPHMud, form.txtADMud, "0", "100", "200")
-        Fill(form.txtACWeat, form.txtAPHWeat, form.txtADWeat, "0", "50", "100")
+        Fill(form, "Mud", "0", "100", "200")
+        Fill(form, "Weat", "0", "50", "100")
         form.btnCalculate.PerformClick()
         Assert.Equal("12:00", form.txtTimeCalculated.Text)
         Assert.Equal("(Mud)", form.lblType.Text)
@@ -144,7 +144,7 @@ Public Class Form1Tests
         Dim form = ShowForm()
         SetTime(form, "10", "45")
         ' 1.5 hours
-        Fill(form.txtACIron, form.txtAPHIron, form.txtADIron, "100", "100", "250")
+        Fill(form, "Iron", "100", "100", "250")
         form.btnCalculate.PerformClick()
         Assert.Equal("12:15", form.txtTimeCalculated.Text)
         form.Close()
@@ -155,7 +155,7 @@ Public Class Form1Tests
         Dim form = ShowForm()
         SetTime(form, "22", "30")
         ' 28 hours
-        Fill(form.txtACWood, form.txtAPHWood, form.txtADWood, "0", "10", "280")
+        Fill(form, "Wood", "0", "10", "280")
         form.btnCalculate.PerformClick()
         Assert.Equal("02:30", form.txtTimeCalculated.Text)
         form.Close()
@@ -165,8 +165,8 @@ Public Class Form1Tests
     Public Sub EmptyFieldsCountAsNothing()
         Dim form = ShowForm()
         ' Mud has no per hour, Iron no current amount: both count as 0 hours.
-        Fill(form.txtACMud, form.txtAPHMud, form.txtADMud, "0", "", "500")
-        Fill(form.txtACIron, form.txtAPHIron, form.txtADIron, "", "10", "500")
+        Fill(form, "Mud", "0", "", "500")
+        Fill(form, "Iron", "", "10", "500")
         form.btnCalculate.PerformClick()
         Assert.Equal("00", form.mtxtTimeCurrentHH.Text)
         Assert.Equal("00", form.mtxtTimeCurrentMM.Text)
@@ -180,9 +180,9 @@ Public Class Form1Tests
         Dim form = ShowForm()
         SetTime(form, "ab", "07")
         ' Wood is not produced and Mud's current amount is no number; Iron takes an hour.
-        Fill(form.txtACWood, form.txtAPHWood, form.txtADWood, "100", "0", "200")
-        Fill(form.txtACMud, form.txtAPHMud, form.txtADMud, "x", "10", "500")
-        Fill(form.txtACIron, form.txtAPHIron, form.txtADIron, "0", "100", "100")
+        Fill(form, "Wood", "100", "0", "200")
+        Fill(form, "Mud", "x", "10", "500")
+        Fill(form, "Iron", "0", "100", "100")
         form.btnCalculate.PerformClick()
         Assert.Equal("00", form.mtxtTimeCurrentHH.Text)
         Assert.Equal("01:07", form.txtTimeCalculated.Text)
@@ -196,7 +196,7 @@ Public Class Form1Tests
         SetTime(form, "10", "00")
         For Each resource In {"Wood", "Mud", "Iron", "Weat"}
             ' Half an hour past the desired amount.
-            Fill(form.Controls("txtAC" & resource), form.Controls("txtAPH" & resource), form.Controls("txtAD" & resource), "150", "100", "100")
+            Fill(form, resource, "150", "100", "100")
         Next
         form.btnCalculate.PerformClick()
         Assert.Equal("10:00", form.txtTimeCalculated.Text)
